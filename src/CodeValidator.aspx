@@ -8,7 +8,7 @@
         <table>
             <tr><td>NPA</td><td><asp:DropDownList ID="comboNPA" runat="server" AutoPostBack="True" /></td></tr>
             <tr><td>Rate Center</td><td><asp:DropDownList ID="comboRateCenter" runat="server" /></td></tr>
-            <tr><td>NXX</td><td><asp:TextBox ID="txtNXX" runat="server" MaxLength="3" /></td></tr>
+            <tr><td>NXX</td><td><asp:TextBox ID="txtNXX" runat="server" /></td></tr>
         </table>
         <asp:Button ID="btnValidate" runat="server" Text="Validate" />
         <p><asp:Label ID="StatusPanel" runat="server" /></p>

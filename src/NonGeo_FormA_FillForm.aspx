@@ -7,7 +7,7 @@
         <h3>Form A - Non-Geographic Code Request</h3>
         <table>
             <tr><td>NPA</td><td><asp:DropDownList ID="comboNPA" runat="server" AutoPostBack="True" /></td></tr>
-            <tr><td>NXX</td><td><asp:TextBox ID="txtNXX" runat="server" MaxLength="3" /></td></tr>
+            <tr><td>NXX</td><td><asp:TextBox ID="txtNXX" runat="server" /></td></tr>
         </table>
         <p><asp:Label ID="lblNotifications" runat="server" ForeColor="Red" /></p>
         <table>

@@ -73,7 +73,8 @@ INSERT INTO xca_NonGeo (NPA, NXX, Tix, EntityID, OCN, Status, PublicRemarks, CNA
     ('600', '306', 1006, 2, '1234', 'A', NULL, NULL, 1, 0, '2025-12-01 08:00:00'),
     ('622', '205', 905, NULL, NULL, 'S', NULL, NULL, 0, 0, '2025-01-10 09:00:00'),
     ('622', '203', 903, NULL, NULL, 'S', NULL, NULL, 0, 0, '2025-01-10 09:00:00'),
-    ('633', '201', 904, NULL, NULL, 'S', NULL, NULL, 0, 0, '2025-01-10 09:00:00');
+    ('633', '201', 904, NULL, NULL, 'S', NULL, NULL, 0, 0, '2025-01-10 09:00:00'),
+    ('633', '202', 906, NULL, NULL, 'S', NULL, NULL, 0, 0, '2025-01-10 09:00:00');
 
 INSERT INTO xca_NonGeo_FormA (Tix, NPA, NXX, OCN, UserID, EntityID, RequestStatus, ApplicationDate, DateOfReceipt, EffectiveDate, LastCorrespondenceDate, ProcessedDate, NameOfService, AuthorizedRep, AuthorizedRepTitle, DBUpdateStamp, TypeOfRequest, RegulatoryApprovalRqrdInfo) VALUES
     (1001, '600', '301', '1234', 1, 2, 'Open', '2025-10-01', '2025-10-02', '2025-11-01', '2025-10-03', '2025-10-04 09:30:00', 'Gateway service', 'Jo Smith', 'Director', '2025-11-03 10:15:00', 'Initial', 'Approval on file'),

@@ -1,0 +1,32 @@
+Public Class SignInTests
+
+    <Fact>
+    Public Sub HandOffStoresTheSessionAndOpensThePage()
+        Dim visitor = Browser.SignIn("Backup")
+        Assert.EndsWith("/RenvoVan/Backup.aspx", visitor.Url.AbsolutePath)
+        Assert.True(visitor.Has("Calendar1"))
+    End Sub
+
+    <Fact>
+    Public Sub PageWithoutTheSessionGoesBackToDefault()
+        Dim visitor As New Browser
+        visitor.Open("/RenvoVan/Backup.aspx")
+        Assert.EndsWith("/RenvoVan/Default.aspx", visitor.Url.AbsolutePath)
+    End Sub
+
+    <Fact>
+    Public Sub HandOffWithoutTheRightAuthStaysOnDefault()
+        Dim visitor As New Browser
+        visitor.Open("/RenvoVan/Default.aspx?Auth=other&UserID=1&Page=Backup")
+        Assert.EndsWith("/RenvoVan/Default.aspx", visitor.Url.AbsolutePath)
+    End Sub
+
+    <Theory>
+    <InlineData("NonGeo_RqstViewCode")>
+    <InlineData("NonGeo_FormA_FillForm")>
+    Public Sub NonGeoPagesSendBackAUserIDThatIsNotA16BitInteger(page As String)
+        Dim visitor = Browser.SignIn(page, "70000")
+        Assert.EndsWith("/RenvoVan/Default.aspx", visitor.Url.AbsolutePath)
+    End Sub
+
+End Class
