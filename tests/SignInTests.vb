@@ -23,7 +23,9 @@ Public Class SignInTests
 
     <Theory>
     <InlineData("NonGeo_RqstViewCode")>
+    <InlineData("NonGeo_ViewCode")>
     <InlineData("NonGeo_FormA_FillForm")>
+    <InlineData("NonGeo_FormC_FillForm")>
     Public Sub NonGeoPagesSendBackAUserIDThatIsNotA16BitInteger(page As String)
         Dim visitor = Browser.SignIn(page, "70000")
         Assert.EndsWith("/RenvoVan/Default.aspx", visitor.Url.AbsolutePath)
