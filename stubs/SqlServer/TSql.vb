@@ -1,4 +1,5 @@
-' Turns the T-SQL that the pages send into SQLite's dialect, changing only what SQLite lacks.
+' Part of the SQL Server stand-in: turns the T-SQL that the pages send into SQLite's dialect,
+' changing only what SQLite lacks.
 Module TSql
 
     ' String literals and comments: kept as they are.
