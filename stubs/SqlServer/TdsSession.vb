@@ -13,10 +13,8 @@ Class TdsSession
     Private Shared ReadOnly Collation As Byte() = {&H9, &H4, &HD0, &H0, &H34}
 
     Private Enum Kind
-        TinyInt
         SmallInt
         Int
-        BigInt
         Bit
         Float
         DateTime
@@ -271,12 +269,12 @@ Class TdsSession
         For i = 0 To kinds.Length - 1
             Dim column = i
             Dim values = rows.Select(Function(r) r(column)).Where(Function(v) Not IsDBNull(v))
-            kinds(i) = KindOf(declared(i), values)
+            kinds(i) = KindOf(declared(i))
             isMax(i) = kinds(i) = Kind.Text AndAlso values.Any(Function(v) Convert.ToString(v, CultureInfo.InvariantCulture).Length > 4000)
             output.Write(0)
             output.Write(CUShort(1))
             Select Case kinds(i)
-                Case Kind.TinyInt, Kind.SmallInt, Kind.Int, Kind.BigInt
+                Case Kind.SmallInt, Kind.Int
                     output.Write(New Byte() {&H26, FixedLength(kinds(i))})
                 Case Kind.Bit
                     output.Write(New Byte() {&H68, 1})
@@ -301,32 +299,22 @@ Class TdsSession
     End Function
 
     ''' <summary>
-    ''' A column of a table keeps its declared type; an expression takes the type of its values.
+    ''' A column of a table keeps its declared type (as the schema writes it); an expression takes
+    ''' the type of its value in the first row.
     ''' </summary>
-    Private Shared Function KindOf(declared As String, values As IEnumerable(Of Object)) As Kind
-        Select Case If(declared, "").ToLowerInvariant()
-            Case "tinyint" : Return Kind.TinyInt
+    Private Shared Function KindOf(declared As String) As Kind
+        Select Case declared
             Case "smallint" : Return Kind.SmallInt
-            Case "int" : Return Kind.Int
-            Case "bigint" : Return Kind.BigInt
+            Case "int", "INTEGER" : Return Kind.Int
             Case "bit" : Return Kind.Bit
-            Case "float", "real", "decimal", "numeric", "money" : Return Kind.Float
-            Case "datetime", "smalldatetime", "date" : Return Kind.DateTime
+            Case "float", "REAL" : Return Kind.Float
+            Case "datetime" : Return Kind.DateTime
         End Select
-        If declared = "INTEGER" OrElse (declared = "BLOB" AndAlso values.Any() AndAlso values.All(Function(v) TypeOf v Is Long)) Then
-            Return If(values.All(Function(v) Convert.ToInt64(v) >= Integer.MinValue AndAlso Convert.ToInt64(v) <= Integer.MaxValue), Kind.Int, Kind.BigInt)
-        End If
-        If declared = "REAL" Then Return Kind.Float
         Return Kind.Text
     End Function
 
     Private Shared Function FixedLength(type As Kind) As Byte
-        Select Case type
-            Case Kind.TinyInt : Return 1
-            Case Kind.SmallInt : Return 2
-            Case Kind.Int : Return 4
-            Case Else : Return 8
-        End Select
+        Return If(type = Kind.SmallInt, CByte(2), CByte(4))
     End Function
 
     Private Sub WriteValue(type As Kind, isLong As Boolean, value As Object)
@@ -341,7 +329,7 @@ Class TdsSession
             Return
         End If
         Select Case type
-            Case Kind.TinyInt, Kind.SmallInt, Kind.Int, Kind.BigInt
+            Case Kind.SmallInt, Kind.Int
                 Dim number = Convert.ToInt64(value, CultureInfo.InvariantCulture)
                 Dim size = FixedLength(type)
                 output.Write(size)
