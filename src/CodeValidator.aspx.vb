@@ -342,7 +342,7 @@ Partial Public Class CodeValidator
                             'check reversed secondary Right
                             For Each drNeighbourPrimary In drNeighbourPrimarySet 'Each Primary EAS
                                 'Only process Entry if not in already in First Sub Set
-                                If CStr(drRequestedPrimary("NPAFrom")) <> CStr(drRequestedPrimary("NPATo")) OrElse CStr(drRequestedPrimary("RateCenterFrom")) <> CStr(drRequestedPrimary("RateCenterTo")) Then
+                                If CStr(drNeighbourPrimary("NPAFrom")) <> CStr(drNeighbourPrimary("NPATo")) OrElse CStr(drNeighbourPrimary("RateCenterFrom")) <> CStr(drNeighbourPrimary("RateCenterTo")) Then
                                     'Get Secondary Set of Neighbouring Code
                                     Dim drNeighbourPrimarySecondarySet() As DataRow = Me.GetLocals(CStr(drNeighbourPrimary("NPATo")), CStr(drNeighbourPrimary("RateCenterTo")), RenvoVan.CodeValidator.EASType.Secondary)
                                     If drNeighbourPrimarySecondarySet IsNot Nothing Then

@@ -24,6 +24,7 @@ Public Class CodeValidatorTests
     <Theory>
     <InlineData("450", "Birchfield", "222", "Secondary EAS Issues Detected Requested In Service 1) 450 Birchfield 514 Ironside 450 Midway 514 Ironside 514 Ironside")>
     <InlineData("450", "Cedarvale", "223", "Secondary EAS Issues Detected Requested In Service 1) 450 Cedarvale 514 Juniper 450 Cedarvale 514 Northgate 450 Cedarvale")>
+    <InlineData("450", "Glenhaven", "228", "Secondary EAS Issues Detected Requested In Service 1) 450 Glenhaven 514 Marlowe 450 Glenhaven 514 Thornbury 450 Glenhaven")>
     <InlineData("450", "Dunmore", "225", "Tertiary EAS Issues Detected Requested In Service 1) 450 Dunmore 514 Lakeshore 450 Pinecrest 514 Summit 450 Riverton 450 Riverton")>
     <InlineData("450", "Foxhollow", "224", "Validation Notes 1) Special Notice for 450 Foxhollow - Foxhollow joins the Elmwood exchange next year.")>
     <InlineData("873", "Tundra Bay", "221", "Validation Notes 1) The requested code of 221 resides within the 10-digit dialing NPA of 873. No EAS checks were performed.")>
@@ -46,11 +47,11 @@ Public Class CodeValidatorTests
     Public Sub RateCentersFollowTheChosenNPAAndItsSubstitution()
         Dim visitor = Browser.SignIn("CodeValidator")
         Assert.Equal({"450", "514", "579", "819", "873"}, visitor.Options("comboNPA"))
-        Assert.Equal({"Alderbrook", "Birchfield", "Cedarvale", "Dunmore", "Elmwood", "Foxhollow"}, visitor.Options("comboRateCenter"))
+        Assert.Equal({"Alderbrook", "Birchfield", "Cedarvale", "Dunmore", "Elmwood", "Foxhollow", "Glenhaven"}, visitor.Options("comboRateCenter"))
         visitor.Post(New Dictionary(Of String, String) From {{"comboNPA", "579"}}, target:="comboNPA")
         Assert.Equal({"Vale Ridge", "Westport"}, visitor.Options("comboRateCenter"))
         visitor.Post(New Dictionary(Of String, String) From {{"comboNPA", "514"}}, target:="comboNPA")
-        Assert.Equal({"Harbourview", "Ironside", "Juniper", "Kingsmere", "Lakeshore"}, visitor.Options("comboRateCenter"))
+        Assert.Equal({"Harbourview", "Ironside", "Juniper", "Kingsmere", "Lakeshore", "Marlowe"}, visitor.Options("comboRateCenter"))
     End Sub
 
     <Theory>

@@ -20,7 +20,8 @@ INSERT INTO xca_User VALUES
 -- Geographic codes. Requests from 450 compare with the same NXX in 514; the chosen rate center
 -- and the neighbour code's rate center decide the result:
 --   Alderbrook + 221: primary;  Birchfield + 222: secondary left;  Cedarvale + 223: secondary right;
---   Dunmore + 225: tertiary;  Elmwood + 224: no issue;  Foxhollow + 224: special notice.
+--   Dunmore + 225: tertiary;  Elmwood + 224: no issue;  Foxhollow + 224: special notice;
+--   Glenhaven + 228: secondary right with no locals of its own.
 -- 579 has the directional ten-digit neighbour 819, and its rate centers include 819's through the
 -- substitution table. 873 is a ten-digit NPA.
 INSERT INTO xca_COCode (NPA, NXX, Status, OCN, EntityID, RateCenter, PublicRemarks) VALUES
@@ -31,11 +32,13 @@ INSERT INTO xca_COCode (NPA, NXX, Status, OCN, EntityID, RateCenter, PublicRemar
     ('450', '225', 'I', '9012', 4, 'Dunmore', NULL),
     ('450', '226', 'I', '9012', 4, 'Foxhollow', NULL),
     ('450', '227', 'R', NULL, NULL, '7 Digit Service', NULL),
+    ('450', '228', 'S', NULL, NULL, 'Glenhaven', NULL),
     ('514', '221', 'I', '5678', 3, 'Harbourview', 'Neighbour code'),
     ('514', '222', 'I', '5678', 3, 'Ironside', NULL),
     ('514', '223', 'I', '1234', 2, 'Juniper', NULL),
     ('514', '224', 'I', '1234', 2, 'Kingsmere', NULL),
     ('514', '225', 'I', '9012', 4, 'Lakeshore', NULL),
+    ('514', '228', 'I', '5678', 3, 'Marlowe', NULL),
     ('579', '231', 'I', '1234', 2, 'Vale Ridge', NULL),
     ('819', '231', 'I', '5678', 3, 'Westport', NULL),
     ('873', '221', 'I', '9012', 4, 'Tundra Bay', NULL);
@@ -57,7 +60,9 @@ INSERT INTO DRASALIX_EAS (NPAFrom, RateCenterFrom, NPATo, RateCenterTo) VALUES
     ('450', 'Dunmore', '450', 'Pinecrest'),
     ('450', 'Pinecrest', '450', 'Riverton'),
     ('514', 'Lakeshore', '514', 'Summit'),
-    ('514', 'Summit', '450', 'Riverton');
+    ('514', 'Summit', '450', 'Riverton'),
+    ('514', 'Marlowe', '514', 'Thornbury'),
+    ('514', 'Thornbury', '450', 'Glenhaven');
 
 -- Non-geographic codes: free (S), assigned with an open Form A (301, 306), in service with Form A
 -- and Form C (302), assigned to another entity (303), assigned without a Form A (304), assigned
