@@ -411,7 +411,7 @@ Partial Public Class CodeValidator
         ' string.
         Dim strReportBuilder As String
         strReportBuilder &= ReportAddReportHeader()
-        ' This throws if the requested NPA has no row for this NXX; see GetNPADescriptionInfo.
+        ' A requested NPA with no row for this NXX gets a blank row; see GetNPADescriptionInfo.
         strReportBuilder &= ReportAddNPADescriptionRow(Me.GetNPADescriptionInfo(strRequestedNPA))
         strReportBuilder &= ReportAddNeighborCodeTableHeader()
 
@@ -986,15 +986,15 @@ Format(Now, "MMMM dd, yyyy - HH:mm") & "<br><br>NPA:&nbsp;&nbsp;" & strRequested
 
     ''' <summary>
     ''' Returns the first row for the given NPA with the requested NXX. The left joins keep a code
-    ''' that has no status or entity. isnull turns a missing OCN, company or remark into an empty
-    ''' string, but RateCenter can still be DBNull.
+    ''' that has no status or entity. isnull turns a missing status, OCN, company or remark into an
+    ''' empty string, but RateCenter can still be DBNull.
     ''' </summary>
     Function GetNPADescriptionInfo(ByVal strNPA As String) As DataRow
         Dim dtCOCodeInfoTable As New DataTable
         Dim oConn As New SqlConnection
         Dim oDA As SqlDataAdapter = New SqlDataAdapter()
         oConn.ConnectionString = strConnectionString
-        Dim oCmd As New SqlCommand("SELECT NPA,NXX,COStatusDescription as Status,isnull(xca_COCode.OCN,'') as OCN,isnull(EntityName,'') as Company,RateCenter,isnull(PublicRemarks,'') as PublicRemarks From xca_COCode Left Join xca_status_codes On xca_COCode.Status=xca_status_codes.COStatus Left Join xca_Entity On xca_COCode.EntityID=xca_Entity.EntityID Where NPA=@NPA AND NXX=@NXX Order by NPA,NXX", oConn)
+        Dim oCmd As New SqlCommand("SELECT NPA,NXX,isnull(COStatusDescription,'') as Status,isnull(xca_COCode.OCN,'') as OCN,isnull(EntityName,'') as Company,RateCenter,isnull(PublicRemarks,'') as PublicRemarks From xca_COCode Left Join xca_status_codes On xca_COCode.Status=xca_status_codes.COStatus Left Join xca_Entity On xca_COCode.EntityID=xca_Entity.EntityID Where NPA=@NPA AND NXX=@NXX Order by NPA,NXX", oConn)
         oCmd.Parameters.AddWithValue("@NPA", strNPA)
         oCmd.Parameters.AddWithValue("@NXX", strRequestedNXX)
         oDA.SelectCommand = oCmd
@@ -1003,7 +1003,8 @@ Format(Now, "MMMM dd, yyyy - HH:mm") & "<br><br>NPA:&nbsp;&nbsp;" & strRequested
         Catch ex As Exception
             DisplayError(ex)
         End Try
-        ' If no row exists for this NPA and NXX, Rows(0) throws and the whole validation fails.
+        ' A code with no row is described by a blank row, with no rate center.
+        If dtCOCodeInfoTable.Rows.Count = 0 Then dtCOCodeInfoTable.Rows.Add(strNPA, strRequestedNXX, "", "", "", DBNull.Value, "")
         Return dtCOCodeInfoTable.Rows(0)
     End Function
 

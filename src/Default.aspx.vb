@@ -25,7 +25,8 @@ Public Class _Default
             Dim tok As String = Session.SessionID
             Session("AuthToken") = tok
             Session("UserID") = Request.QueryString("UserID")
-            Response.Redirect(Request.QueryString("Page") & ".aspx")
+            ' ~/ keeps the page inside this application, whatever the Page value names.
+            Response.Redirect("~/" & Request.QueryString("Page") & ".aspx")
         End If
     End Sub
 

@@ -616,6 +616,9 @@ Public Class NonGeo_FormA_FillForm
             Response.Redirect("/RenvoVan/NonGeo_ViewCode.aspx")
 
         Catch ex As Exception
+            Page.MaintainScrollPositionOnPostBack = False
+            lblNotifications.Visible = True
+            lblNotifications.Text = "ERRORS:<br> Error saving Form A - Try again or call for help ??!?!"
         End Try
 
     End Sub
@@ -928,23 +931,24 @@ Public Class NonGeo_FormA_FillForm
 
     Private Sub dbSaveFormA(strUpdateNonGeoTable_query As String, strUpdateNonGeoFormATable_query As String)
         Dim clsSQLCommand = New SqlCommand()
-        Dim clsSQLConnection As New SqlConnection()
-        clsSQLConnection.ConnectionString = strConnectionString
-        clsSQLCommand.Connection = clsSQLConnection
+        'Both statements run in one transaction; disposing the connection before the commit rolls them back.
+        Using clsSQLConnection As New SqlConnection()
+            clsSQLConnection.ConnectionString = strConnectionString
+            clsSQLCommand.Connection = clsSQLConnection
 
-        clsSQLCommand.CommandText = strUpdateNonGeoTable_query
-        clsSQLCommand.CommandType = CommandType.Text
-        AddFormAParameters(clsSQLCommand)
-        Dim cmdDataAdapter As New SqlDataAdapter()
-        cmdDataAdapter.SelectCommand = clsSQLCommand
-        clsSQLConnection.Open()     '#### Open the database here
-        clsSQLCommand.ExecuteNonQuery()
-        clsSQLConnection.Close()         '##### Close the database here
-        clsSQLCommand.CommandText = strUpdateNonGeoFormATable_query
-        clsSQLConnection.Open()
-        clsSQLCommand.ExecuteNonQuery()
-        clsSQLConnection.Close()         '##### Close the database here
-        clsSQLConnection.Dispose()       'Q: What's with the Dispose?  (Because the web page remains live after we close the connection.)
+            clsSQLCommand.CommandText = strUpdateNonGeoTable_query
+            clsSQLCommand.CommandType = CommandType.Text
+            AddFormAParameters(clsSQLCommand)
+            Dim cmdDataAdapter As New SqlDataAdapter()
+            cmdDataAdapter.SelectCommand = clsSQLCommand
+            clsSQLConnection.Open()     '#### Open the database here
+            clsSQLCommand.Transaction = clsSQLConnection.BeginTransaction()
+            clsSQLCommand.ExecuteNonQuery()
+            clsSQLCommand.CommandText = strUpdateNonGeoFormATable_query
+            clsSQLCommand.ExecuteNonQuery()
+            clsSQLCommand.Transaction.Commit()
+            clsSQLConnection.Close()         '##### Close the database here
+        End Using
     End Sub
 
     Protected Sub linkApplicationDateToday_Click(sender As Object, e As EventArgs) Handles linkApplicationDateToday.Click

@@ -344,6 +344,8 @@ Public Class NonGeo_FormC_FillForm
 
             Try
                 dbSaveFormC(strUpdateNonGeoTable_query, strUpdateNonGeoFormATable_query, strInsertNonGeoFormCTable_query)
+                ' After a rollback dbSaveFormC shows its error, and the form stays.
+                If lblNotifications.Visible Then Exit Sub
                 'all DB stuff is committed
                 Session("NonGeo_ViewCode:RequestSource") = "NonGeo_FormC_FillForm"
                 Session("NonGeo:NPA") = comboNPA.SelectedValue.ToString()

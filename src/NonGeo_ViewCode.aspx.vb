@@ -55,8 +55,8 @@ Partial Class NonGeo_ViewCode
 
             'Get the details about the code
             Dim boolExistsNonGeo As Boolean = dbGetNonGeo()
-            ' A False result means the code's row has status S. In that case none of the detail
-            ' labels were filled, so the details panel is hidden.
+            ' A False result means the code's row has status S, or that the code has no single row.
+            ' In that case none of the detail labels were filled, so the details panel is hidden.
             If boolExistsNonGeo Then  'if the code exists in xca_nongeo, set up the page to show the code details
                 panelCodeDetails.Visible = True
                 lblNonGeoDetails.Visible = False
@@ -154,7 +154,7 @@ Partial Class NonGeo_ViewCode
         ' ISNULL turns nullable columns into the literal text 'NULL', so CStr below does not meet
         ' DBNull. Columns not wrapped this way must hold a value, or CStr throws.
         strSQLNonGeo &= " Tix, xca_NonGeo.EntityID, ISNULL(xca_NonGeo.OCN,'NULL') AS OCN, Status, ISNULL(PublicRemarks,'NULL') AS PublicRemarks, ISNULL(CNARemarks,'NULL') AS CNARemarks, AddToBIRRDSRqrd, UpdateBIRRDSRqrd, DBUpdateStamp,"
-        strSQLNonGeo &= " RTRIM(ISNULL(xca_Entity_OCN_Web.Company,'NULL')) AS Company, RTRIM(ISNULL(xca_Entity.EntityName,'NULL')) AS EntityName, RTRIM(xca_Status_codes.COStatusDescription) AS COStatusDescription"
+        strSQLNonGeo &= " RTRIM(ISNULL(xca_Entity_OCN_Web.Company,'NULL')) AS Company, RTRIM(ISNULL(xca_Entity.EntityName,'NULL')) AS EntityName, RTRIM(ISNULL(xca_Status_codes.COStatusDescription,'NULL')) AS COStatusDescription"
         strSQLNonGeo &= " FROM xca_NonGeo"
         ' The LEFT OUTER JOINs keep the code's row even when no OCN, entity or status description
         ' matches. The ISNULL wrappers then show 'NULL' in the parentheses.
@@ -201,7 +201,7 @@ Partial Class NonGeo_ViewCode
                 Return True
 
             Else
-                Return True 'code is available (not in xca_Nongeo)
+                Return False 'code is available (not in xca_Nongeo)
             End If
 
         Catch ex As Exception

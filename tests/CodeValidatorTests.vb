@@ -44,6 +44,13 @@ Public Class CodeValidatorTests
     End Sub
 
     <Fact>
+    Public Sub CodeWithoutAStatusDescriptionOrANeighbourCodeStillGetsItsReport()
+        Dim report = Plain(Validate("450", "Elmwood", "229").Html)
+        Assert.Contains("Requested Code NPA NXX Status Company OCN Rate Center Public Remarks 450 229 Elmwood", report)
+        Assert.Contains("Neighbouring Codes NPA NXX Status Company OCN Rate Center Public Remarks 514 229 ", report)
+    End Sub
+
+    <Fact>
     Public Sub RateCentersFollowTheChosenNPAAndItsSubstitution()
         Dim visitor = Browser.SignIn("CodeValidator")
         Assert.Equal({"450", "514", "579", "819", "873"}, visitor.Options("comboNPA"))

@@ -147,6 +147,16 @@ Public Class FormATests
         Assert.Equal("ERRORS:<br> <br> This entity has no Initial code yet - use an Initial code", Errors(growth))
     End Sub
 
+    <Fact>
+    Public Sub FailedSaveIsReportedAndLeavesTheCodeFree()
+        Dim visitor = GrowthForm("622")
+        Dim values = GrowthValues()
+        values("txtNameOfService") = New String("x"c, 101)
+        visitor.Post(values, button:="btnSubmit")
+        Assert.Equal("ERRORS:<br> Error saving Form A - Try again or call for help ??!?!", Errors(visitor))
+        Assert.Equal("203", GrowthForm("622").Value("txtNXX"))
+    End Sub
+
     <Theory>
     <InlineData("txtEffectiveDate", "21/12/2026", "Effective Date is before (Application Date + 21 days)")>
     <InlineData("txtEffectiveDate", "02/06/2027", "Effective Date is after (Application Date + 6 months)")>

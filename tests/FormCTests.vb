@@ -1,9 +1,9 @@
 Public Class FormCTests
 
-    Private Shared Function Submit(nxx As String, inServiceDate As String) As Browser
+    Private Shared Function Submit(nxx As String, inServiceDate As String, Optional title As String = "Director") As Browser
         Dim visitor = Browser.SignIn("NonGeo_FormC_FillForm")
         visitor.Post(New Dictionary(Of String, String) From {
-            {"txtNXX", nxx}, {"txtAuthRepName", "Jo Smith"}, {"txtAuthRepTitle", "Director"},
+            {"txtNXX", nxx}, {"txtAuthRepName", "Jo Smith"}, {"txtAuthRepTitle", title},
             {"txtFormCDate", "10/12/2026"}, {"txtInServiceDate", inServiceDate}}, button:="btnSubmit")
         Return visitor
     End Function
@@ -42,6 +42,13 @@ Public Class FormCTests
     Public Sub EachCodeCheckStopsTheChain(nxx As String, message As String)
         Dim visitor = Submit(nxx, "01/06/2026")
         Assert.Equal("ERRORS:<br> <br> " & message, visitor.Label("lblNotifications"))
+        Assert.EndsWith("/NonGeo_FormC_FillForm.aspx", visitor.Url.AbsolutePath)
+    End Sub
+
+    <Fact>
+    Public Sub FailedSaveIsReportedOnTheForm()
+        Dim visitor = Submit("301", "01/06/2026", New String("x"c, 101))
+        Assert.Equal("ERRORS:<br> Error saving Form C - Try again or call for help ??!?!", visitor.Label("lblNotifications"))
         Assert.EndsWith("/NonGeo_FormC_FillForm.aspx", visitor.Url.AbsolutePath)
     End Sub
 

@@ -62,6 +62,14 @@ Public Class NonGeoViewTests
         Assert.False(visitor.Has("lblTix"))
         Assert.False(visitor.Has("lblFormATix"))
         Assert.False(visitor.Has("lblFormCTix"))
+        visitor = Browser.SignIn("NonGeo_ViewCode")
+        Assert.Equal("Code is Available (status S)", visitor.Label("lblNonGeoDetails"))
+        Assert.False(visitor.Has("lblTix"))
+    End Sub
+
+    <Fact>
+    Public Sub StatusWithoutADescriptionIsShownAsNULL()
+        Assert.Equal("P  (NULL)", Request("307").Label("lblStatus"))
     End Sub
 
     <Fact>

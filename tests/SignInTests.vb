@@ -21,6 +21,16 @@ Public Class SignInTests
         Assert.EndsWith("/RenvoVan/Default.aspx", visitor.Url.AbsolutePath)
     End Sub
 
+    <Fact>
+    Public Sub HandOffOpensOnlyPagesOfThisSite()
+        Using client As New HttpClient(New HttpClientHandler With {.AllowAutoRedirect = False})
+            Dim response = client.GetAsync(Browser.Site & "/RenvoVan/Default.aspx?Auth=drasalix&UserID=1&Page=http://example.com/x").Result
+            Dim target As New Uri(response.RequestMessage.RequestUri, response.Headers.Location)
+            Assert.Equal("127.0.0.1", target.Host)
+            Assert.StartsWith("/RenvoVan/", target.AbsolutePath)
+        End Using
+    End Sub
+
     <Theory>
     <InlineData("NonGeo_RqstViewCode")>
     <InlineData("NonGeo_ViewCode")>

@@ -31,7 +31,8 @@ Module TSql
     ''' <summary>
     ''' Three-part names lose their database and schema, GetDate() and ISNULL become their SQLite
     ''' forms, TOP n becomes LIMIT n, and text columns of a new table compare without case, as
-    ''' under SQL Server's default collation. String literals are left as they are.
+    ''' under SQL Server's default collation, and hold no more than their declared length. String
+    ''' literals are left as they are.
     ''' </summary>
     Function Translate(statement As String) As String
         Dim top As String = Nothing
@@ -48,6 +49,8 @@ Module TSql
                                      Return "select" & m.Groups(1).Value
                                  End Function, RegexOptions.IgnoreCase)
             If createTable Then
+                ' A value longer than its column fails, as SQL Server's "would be truncated" does.
+                part = Regex.Replace(part, "\b(\w+)\s+n?(var)?char\s*\(\s*(\d+)\s*\)", "$0 CHECK (length($1) <= $3)", RegexOptions.IgnoreCase)
                 part = Regex.Replace(part, "\bn?(var)?char\b(\s*\([^)]*\))?|\bn?text\b", "$0 COLLATE NOCASE", RegexOptions.IgnoreCase)
             End If
             parts(i) = part

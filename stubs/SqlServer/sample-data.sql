@@ -22,6 +22,7 @@ INSERT INTO xca_User VALUES
 --   Alderbrook + 221: primary;  Birchfield + 222: secondary left;  Cedarvale + 223: secondary right;
 --   Dunmore + 225: tertiary;  Elmwood + 224: no issue;  Foxhollow + 224: special notice;
 --   Glenhaven + 228: secondary right with no locals of its own.
+-- 450-229 has a status with no description, and 514 has no 229.
 -- 579 has the directional ten-digit neighbour 819, and its rate centers include 819's through the
 -- substitution table. 873 is a ten-digit NPA.
 INSERT INTO xca_COCode (NPA, NXX, Status, OCN, EntityID, RateCenter, PublicRemarks) VALUES
@@ -33,6 +34,7 @@ INSERT INTO xca_COCode (NPA, NXX, Status, OCN, EntityID, RateCenter, PublicRemar
     ('450', '226', 'I', '9012', 4, 'Foxhollow', NULL),
     ('450', '227', 'R', NULL, NULL, '7 Digit Service', NULL),
     ('450', '228', 'S', NULL, NULL, 'Glenhaven', NULL),
+    ('450', '229', 'U', NULL, NULL, 'Elmwood', NULL),
     ('514', '221', 'I', '5678', 3, 'Harbourview', 'Neighbour code'),
     ('514', '222', 'I', '5678', 3, 'Ironside', NULL),
     ('514', '223', 'I', '1234', 2, 'Juniper', NULL),
@@ -66,7 +68,7 @@ INSERT INTO DRASALIX_EAS (NPAFrom, RateCenterFrom, NPATo, RateCenterTo) VALUES
 
 -- Non-geographic codes: free (S), assigned with an open Form A (301, 306), in service with Form A
 -- and Form C (302), assigned to another entity (303), assigned without a Form A (304), assigned
--- with a closed Form A (305).
+-- with a closed Form A (305), and with a status that has no description (307).
 INSERT INTO xca_NonGeo (NPA, NXX, Tix, EntityID, OCN, Status, PublicRemarks, CNARemarks, AddToBIRRDSRqrd, UpdateBIRRDSRqrd, DBUpdateStamp) VALUES
     ('600', '201', 901, NULL, NULL, 'S', NULL, NULL, 0, 0, '2025-01-10 09:00:00'),
     ('600', '202', 902, NULL, NULL, 'S', NULL, NULL, 0, 0, '2025-01-10 09:00:00'),
@@ -76,6 +78,7 @@ INSERT INTO xca_NonGeo (NPA, NXX, Tix, EntityID, OCN, Status, PublicRemarks, CNA
     ('600', '304', 1004, 2, '1234', 'A', NULL, NULL, 1, 0, '2025-11-05 12:00:00'),
     ('600', '305', 1005, 2, '1234', 'A', NULL, NULL, 1, 0, '2025-11-06 13:00:00'),
     ('600', '306', 1006, 2, '1234', 'A', NULL, NULL, 1, 0, '2025-12-01 08:00:00'),
+    ('600', '307', 907, 2, '1234', 'P', NULL, NULL, 1, 0, '2025-12-02 08:00:00'),
     ('622', '205', 905, NULL, NULL, 'S', NULL, NULL, 0, 0, '2025-01-10 09:00:00'),
     ('622', '203', 903, NULL, NULL, 'S', NULL, NULL, 0, 0, '2025-01-10 09:00:00'),
     ('633', '201', 904, NULL, NULL, 'S', NULL, NULL, 0, 0, '2025-01-10 09:00:00'),
