@@ -18,7 +18,7 @@ Public Class NonGeo_FormC_FillForm
         strUserID = Session("UserID")
         Try
             ' UserID must parse as an Int16, otherwise the user is sent back to the start page.
-            Dim tmpInt As Int16 = Int16.Parse(strUserID)
+            Int16.Parse(strUserID)
         Catch ex As Exception
             Response.Redirect("/RenvoVan/Default.aspx")
         End Try
@@ -58,9 +58,9 @@ Public Class NonGeo_FormC_FillForm
         myDataAdapter.SelectCommand = comm
         Try
             myDataAdapter.Fill(dtNPAList)
-            DBGet_NPAs = (0)
+            DBGet_NPAs = 0
         Catch ex As Exception
-            DBGet_NPAs = (1)
+            DBGet_NPAs = 1
             DisplayError(ex)
         End Try
     End Function
@@ -74,9 +74,7 @@ Public Class NonGeo_FormC_FillForm
 
 
     Private Sub FillCNAInfo()
-        Dim currentNPA As String
         Dim tmpDataTable As DataTable = New DataTable()
-        currentNPA = comboNPA.SelectedValue.ToString()
         Dim myConnection = New SqlClient.SqlConnection
         myConnection.ConnectionString = strConnectionString
         Dim myDataAdapter As New SqlClient.SqlDataAdapter
@@ -104,9 +102,7 @@ Public Class NonGeo_FormC_FillForm
     End Sub
 
     Private Sub FillApplicantInfo()
-        Dim currentNPA As String
         Dim tmpDataTable As DataTable = New DataTable()
-        currentNPA = comboNPA.SelectedValue.ToString()
         Dim myConnection = New SqlClient.SqlConnection
         myConnection.ConnectionString = strConnectionString
         Dim myDataAdapter As New SqlClient.SqlDataAdapter
@@ -257,7 +253,7 @@ Public Class NonGeo_FormC_FillForm
     ''' </summary>
     Private Function DateIsGood(ByVal strDateText As String) As Boolean
         Try
-            Dim tmpDateIn As DateTime = DateTime.ParseExact(strDateText, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
+            DateTime.ParseExact(strDateText, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
             DateIsGood = True
         Catch ex As FormatException
             DateIsGood = False
@@ -323,8 +319,7 @@ Public Class NonGeo_FormC_FillForm
         Catch ex As Exception
             DisplayError(ex)
         End Try
-        dbGetCurrentTix = (0)
-        Exit Function
+        dbGetCurrentTix = 0
     End Function
 
 
@@ -415,9 +410,7 @@ Public Class NonGeo_FormC_FillForm
     ''' input must already have passed DateIsGood.
     ''' </summary>
     Function SQLformatDate(ByVal strDateIn As String) As String
-        Dim tmpDate As DateTime = DateTime.ParseExact(strDateIn, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
-        Dim SQLDate As String = tmpDate.ToString("yyyy-MM-dd")
-        SQLformatDate = SQLDate
+        SQLformatDate = DateTime.ParseExact(strDateIn, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd")
     End Function
 
     Function ScreenformatDate(ByVal dtDateIn As DateTime) As String
@@ -467,7 +460,7 @@ Public Class NonGeo_FormC_FillForm
                 command.Parameters.AddWithValue("@NPA", comboNPA.SelectedValue.ToString())
                 command.Parameters.AddWithValue("@NXX", txtNXX.Text)
                 ' Page_Load has already checked that this value parses as an integer.
-                command.Parameters.AddWithValue("@UserID", CType(CType(Session("UserID"), String), Integer))
+                command.Parameters.AddWithValue("@UserID", CType(Session("UserID"), Integer))
                 ' This relies on the label filled by FillApplicantInfo on the first load.
                 command.Parameters.AddWithValue("@EntityID", CType(lblEntityID.Text, Integer))
                 command.Parameters.AddWithValue("@InServiceDate", SQLformatDate(txtInServiceDate.Text))
@@ -502,10 +495,9 @@ Public Class NonGeo_FormC_FillForm
         End Using
     End Sub
 
-    Protected Sub linkApplicationDateToday_Click(sender As Object, e As EventArgs) Handles linkFormCDateToday.Click
-        Dim tmpDate As DateTime = DateTime.Today
+    Protected Sub linkFormCDateToday_Click(sender As Object, e As EventArgs) Handles linkFormCDateToday.Click
         ' Uses the same dd/MM/yyyy form that validation expects.
-        txtFormCDate.Text = ScreenformatDate(tmpDate)
+        txtFormCDate.Text = ScreenformatDate(DateTime.Today)
     End Sub
 
     Protected Sub linkInServiceDateFetchEffectiveDateFormA_Click(sender As Object, e As EventArgs) Handles linkInServiceDateFetchEffectiveDateFormA.Click
@@ -614,7 +606,7 @@ Public Class NonGeo_FormC_FillForm
         Catch ex As Exception
             DisplayError(ex)
         End Try
-        dtGetEffectiveDate = (Nothing)
+        dtGetEffectiveDate = Nothing
     End Function
 
     ''' <summary>
@@ -654,7 +646,6 @@ Public Class NonGeo_FormC_FillForm
     ''' Returns Nothing when no single match is found, and the calling message then shows "()".
     ''' </summary>
     Private Function getAssignedEntityName(ByVal strNPA As String, ByVal strNXX As String) As String
-        Dim tmpStrEntityName As String
         Dim NumOfCodeRows As Integer
         Dim tmpDataTable As DataTable = New DataTable
 
@@ -671,8 +662,7 @@ Public Class NonGeo_FormC_FillForm
             NumOfCodeRows = tmpDataTable.Rows.Count
             If NumOfCodeRows = 1 Then
                 If (Not IsDBNull(tmpDataTable(0)("EntityName"))) Then
-                    tmpStrEntityName = CType(tmpDataTable(0)("EntityName"), String)
-                    getAssignedEntityName = (tmpStrEntityName)
+                    getAssignedEntityName = CType(tmpDataTable(0)("EntityName"), String)
                     Exit Function
                 End If
             End If
