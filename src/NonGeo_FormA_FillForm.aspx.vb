@@ -61,9 +61,9 @@ Public Class NonGeo_FormA_FillForm
         Dim clsSQLConnection As New SqlConnection
         clsSQLConnection.ConnectionString = strConnectionString   'Note: strConnectionString is public
 
-        Dim strSQLCommand As New SqlCommand("select distinct NPA from xca_NonGeo where status='S' order by NPA", clsSQLConnection)
+        Dim clsSQLCommand As New SqlCommand("select distinct NPA from xca_NonGeo where status='S' order by NPA", clsSQLConnection)
         Dim clsDataAdapter As New SqlDataAdapter()
-        clsDataAdapter.SelectCommand = strSQLCommand
+        clsDataAdapter.SelectCommand = clsSQLCommand
 
         Try
             clsDataAdapter.Fill(dtNPAList)  'dtNPAList is public and empty when we get here
@@ -85,9 +85,9 @@ Public Class NonGeo_FormA_FillForm
         clsSQLConnection.ConnectionString = strConnectionString
         Dim clsDataAdapter As New SqlDataAdapter()
 
-        Dim strSQLCommand As New SqlCommand("select top 1 NXX from xca_NonGeo where status='S' and NPA=@NPA order by NXX ASC", clsSQLConnection)
-        strSQLCommand.Parameters.AddWithValue("@NPA", strNPA)
-        clsDataAdapter.SelectCommand = strSQLCommand
+        Dim clsSQLCommand As New SqlCommand("select top 1 NXX from xca_NonGeo where status='S' and NPA=@NPA order by NXX ASC", clsSQLConnection)
+        clsSQLCommand.Parameters.AddWithValue("@NPA", strNPA)
+        clsDataAdapter.SelectCommand = clsSQLCommand
 
         Try
             clsDataAdapter.Fill(dtQueryResults)
@@ -113,20 +113,19 @@ Public Class NonGeo_FormA_FillForm
 
     Private Sub FillCNAInfo()
 
-        Dim dtBillingCodeDetails As New DataTable()
-        Dim strNPA As String = comboNPA.SelectedValue.ToString()
+        Dim dtQueryResults As New DataTable()
 
         Dim clsSQLConnection As New SqlConnection
         clsSQLConnection.ConnectionString = strConnectionString
         Dim clsDataAdapter As New SqlDataAdapter()
 
-        Dim strSQLCommand As New SqlCommand("Select * from xca_Entity where entityid=1", clsSQLConnection)
-        clsDataAdapter.SelectCommand = strSQLCommand
+        Dim clsSQLCommand As New SqlCommand("Select * from xca_Entity where entityid=1", clsSQLConnection)
+        clsDataAdapter.SelectCommand = clsSQLCommand
 
         Try
-            clsDataAdapter.Fill(dtBillingCodeDetails)
+            clsDataAdapter.Fill(dtQueryResults)
 
-            Dim rowCNA As DataRow = dtBillingCodeDetails(0)
+            Dim rowCNA As DataRow = dtQueryResults(0)
 
             lblCNAEntityName.Text = rowCNA("EntityName")
             lblCNAContactName.Text = rowCNA("EntityContact")
@@ -146,21 +145,20 @@ Public Class NonGeo_FormA_FillForm
 
     Private Sub FillApplicantInfo()
 
-        Dim dtBillingCodeDetails As New DataTable()
-        Dim strNPA As String = comboNPA.SelectedValue.ToString()
+        Dim dtQueryResults As New DataTable()
 
         Dim clsSQLConnection As New SqlConnection
         clsSQLConnection.ConnectionString = strConnectionString
         Dim clsDataAdapter As New SqlDataAdapter()
 
-        Dim strSQLCommand As New SqlCommand("Select xca_User.*, xca_Entity.EntityName from xca_User join xca_Entity on xca_Entity.EntityID=xca_user.EntityID where xca_user.UserID=@UserID", clsSQLConnection)
-        strSQLCommand.Parameters.AddWithValue("@UserID", strUserID)
-        clsDataAdapter.SelectCommand = strSQLCommand
+        Dim clsSQLCommand As New SqlCommand("Select xca_User.*, xca_Entity.EntityName from xca_User join xca_Entity on xca_Entity.EntityID=xca_user.EntityID where xca_user.UserID=@UserID", clsSQLConnection)
+        clsSQLCommand.Parameters.AddWithValue("@UserID", strUserID)
+        clsDataAdapter.SelectCommand = clsSQLCommand
 
         Try
-            clsDataAdapter.Fill(dtBillingCodeDetails)
+            clsDataAdapter.Fill(dtQueryResults)
 
-            Dim rowApplicant As DataRow = dtBillingCodeDetails(0)
+            Dim rowApplicant As DataRow = dtQueryResults(0)
 
             lblAppEntityName.Text = rowApplicant("EntityName")
             lblAppContactName.Text = rowApplicant("UserName")
@@ -445,7 +443,7 @@ Public Class NonGeo_FormA_FillForm
 
     Private Function DateIsGood(ByVal strDateText As String) As Boolean
         Try
-            Dim dateval As DateTime = DateTime.ParseExact(strDateText, "dd/MM/yyyy", CultureInfo.InvariantCulture)
+            DateTime.ParseExact(strDateText, "dd/MM/yyyy", CultureInfo.InvariantCulture)
             Return True
         Catch ex As FormatException
             Return False
@@ -455,20 +453,20 @@ Public Class NonGeo_FormA_FillForm
     Private Function CodeIsAvailable(ByVal strNPA As String, ByVal strNXX As String) As Boolean
         'Returns true if the NPA-NXX passed in has Status S (is available).
 
-        Dim dtBillingCodeDetails As New DataTable()
+        Dim dtQueryResults As New DataTable()
         Dim clsSQLConnection As New SqlConnection()
         clsSQLConnection.ConnectionString = strConnectionString
         Dim clsDataAdapter As New SqlDataAdapter()
-        Dim strSQLCommand As New SqlCommand("Select * from xca_NonGeo Where NPA=@NPA and NXX=@NXX", clsSQLConnection)
-        strSQLCommand.Parameters.AddWithValue("@NPA", strNPA)
-        strSQLCommand.Parameters.AddWithValue("@NXX", strNXX)
-        clsDataAdapter.SelectCommand = strSQLCommand
+        Dim clsSQLCommand As New SqlCommand("Select * from xca_NonGeo Where NPA=@NPA and NXX=@NXX", clsSQLConnection)
+        clsSQLCommand.Parameters.AddWithValue("@NPA", strNPA)
+        clsSQLCommand.Parameters.AddWithValue("@NXX", strNXX)
+        clsDataAdapter.SelectCommand = clsSQLCommand
 
         Try
-            clsDataAdapter.Fill(dtBillingCodeDetails)
+            clsDataAdapter.Fill(dtQueryResults)
 
-            If dtBillingCodeDetails.Rows.Count = 1 Then
-                If CStr(dtBillingCodeDetails(0)("Status")) = "S" Then     'Selected (Available)
+            If dtQueryResults.Rows.Count = 1 Then
+                If CStr(dtQueryResults(0)("Status")) = "S" Then     'Selected (Available)
                     Return True
                 End If
             End If
@@ -482,18 +480,18 @@ Public Class NonGeo_FormA_FillForm
     Private Function dbGetNextTix() As Integer
         'Returns the Tix number to be used for this next (to be inserted) source code record.
 
-        Dim dtBillingCodeDetails As New DataTable()
+        Dim dtQueryResults As New DataTable()
         Dim clsSQLConnection As New SqlConnection()
         clsSQLConnection.ConnectionString = strConnectionString
         Dim clsDataAdapter As New SqlDataAdapter()
-        Dim strSQLCommand As New SqlCommand("Select Max(Tix) as Tix from xca_NonGeo", clsSQLConnection)
-        clsDataAdapter.SelectCommand = strSQLCommand            'build the query
+        Dim clsSQLCommand As New SqlCommand("Select Max(Tix) as Tix from xca_NonGeo", clsSQLConnection)
+        clsDataAdapter.SelectCommand = clsSQLCommand            'build the query
 
         Try
-            clsDataAdapter.Fill(dtBillingCodeDetails)
+            clsDataAdapter.Fill(dtQueryResults)
 
-            If dtBillingCodeDetails.Rows.Count = 1 Then
-                Return CInt(dtBillingCodeDetails(0)("Tix")) + 1
+            If dtQueryResults.Rows.Count = 1 Then
+                Return CInt(dtQueryResults(0)("Tix")) + 1
             End If
         Catch ex As Exception
             DisplayError(ex)
@@ -529,12 +527,12 @@ Public Class NonGeo_FormA_FillForm
             Dim iForecast11 As Integer = Int32.Parse(txtForecast11.Text)
             Dim iForecast12 As Integer = Int32.Parse(txtForecast12.Text)
 
-            iAvailableTotal = Int32.Parse(txtAvailablePending.Text) + Int32.Parse(Math.Round(dblAvailableAssigned))
+            iAvailableTotal = Int32.Parse(txtAvailablePending.Text) + CInt(Math.Round(dblAvailableAssigned))
             Dim iTotalForecastNumbers = iForecast1 + iForecast2 + iForecast3 + iForecast4 + iForecast5 + iForecast6 + iForecast7 + iForecast8 + iForecast9 + iForecast10 + iForecast11 + iForecast12
-            iAvailableTotal = Int32.Parse(txtAvailablePending.Text) + Int32.Parse(Math.Round(dblAvailableAssigned))
+            iAvailableTotal = Int32.Parse(txtAvailablePending.Text) + CInt(Math.Round(dblAvailableAssigned))
 
-            Dim dblMonthlyAverageForCode As Double = Double.Parse(iTotalForecastNumbers) / 12#
-            Dim dblSingleCode = Double.Parse(iAvailableTotal)
+            Dim dblMonthlyAverageForCode As Double = iTotalForecastNumbers / 12#
+            Dim dblSingleCode As Double = iAvailableTotal
             dblGrowthRate = dblMonthlyAverageForCode
             dblMonthsToExhaust = dblSingleCode / dblMonthlyAverageForCode
             txtAvailableTotal.Text = iAvailableTotal.ToString()                            'put the Available Total in the box
@@ -787,34 +785,31 @@ Public Class NonGeo_FormA_FillForm
         'String in (CSR-expected format):  dd/MM/yyyy  (ddmmyyyy)
         'String out (to be used for SQL insert/update query):  yyyy-MM-dd (yyyymmdd)
 
-        Dim screenDtValue As DateTime = DateTime.ParseExact(strDateIn, "dd/MM/yyyy", CultureInfo.InvariantCulture)
-        Dim sqlFormattedDate As String = screenDtValue.ToString("yyyy-MM-dd")
-        Return sqlFormattedDate
+        Return DateTime.ParseExact(strDateIn, "dd/MM/yyyy", CultureInfo.InvariantCulture).ToString("yyyy-MM-dd")
     End Function
 
     Public Function ScreenformatDate(ByVal dtDateIn As DateTime) As String
         'String in:  DateTime value
         'String out (for the screen):  dd/MM/yyyy (ddmmyyyy)
 
-        Dim strDateOut As String = dtDateIn.ToString("dd\/MM\/yyyy")
-        Return strDateOut
+        Return dtDateIn.ToString("dd\/MM\/yyyy")
     End Function
 
     Private Function OCNisValid() As Boolean
         'Returns true if the OCN passed in has a valid value (exists in the xca_Entity_OCN_Web table and is valid).
 
-        Dim dtBillingCodeDetails As New DataTable()
+        Dim dtQueryResults As New DataTable()
         Dim clsSQLConnection As New SqlConnection()
         clsSQLConnection.ConnectionString = strConnectionString
         Dim clsDataAdapter As New SqlDataAdapter()
-        Dim strSQLCommand As New SqlCommand("Select distinct OCN from xca_Entity_OCN_Web Where OCN = @OCN", clsSQLConnection)
-        strSQLCommand.Parameters.AddWithValue("@OCN", txtOCN.Text)
-        clsDataAdapter.SelectCommand = strSQLCommand
+        Dim clsSQLCommand As New SqlCommand("Select distinct OCN from xca_Entity_OCN_Web Where OCN = @OCN", clsSQLConnection)
+        clsSQLCommand.Parameters.AddWithValue("@OCN", txtOCN.Text)
+        clsDataAdapter.SelectCommand = clsSQLCommand
 
         Try
-            clsDataAdapter.Fill(dtBillingCodeDetails)
+            clsDataAdapter.Fill(dtQueryResults)
 
-            If dtBillingCodeDetails.Rows.Count = 1 Then
+            If dtQueryResults.Rows.Count = 1 Then
                 Return True
             End If
         Catch ex As Exception
@@ -831,9 +826,9 @@ Public Class NonGeo_FormA_FillForm
         Dim clsSQLConnection As New SqlConnection()
         clsSQLConnection.ConnectionString = strConnectionString
         Dim clsDataAdapter As New SqlDataAdapter()
-        Dim strSQLCommand As New SqlCommand("Select NPA,NXX,OCN,TypeOfRequest from xca_NonGeo_FormA Where OCN = @OCN AND TypeOfRequest='Initial'", clsSQLConnection)
-        strSQLCommand.Parameters.AddWithValue("@OCN", txtOCN.Text)
-        clsDataAdapter.SelectCommand = strSQLCommand
+        Dim clsSQLCommand As New SqlCommand("Select NPA,NXX,OCN,TypeOfRequest from xca_NonGeo_FormA Where OCN = @OCN AND TypeOfRequest='Initial'", clsSQLConnection)
+        clsSQLCommand.Parameters.AddWithValue("@OCN", txtOCN.Text)
+        clsDataAdapter.SelectCommand = clsSQLCommand
 
         Try
             clsDataAdapter.Fill(dtInitialCodeDetails)
@@ -952,21 +947,15 @@ Public Class NonGeo_FormA_FillForm
     End Sub
 
     Protected Sub linkApplicationDateToday_Click(sender As Object, e As EventArgs) Handles linkApplicationDateToday.Click
-        Dim dtToday As DateTime = DateTime.Today
-
-        txtApplicationDate.Text = ScreenformatDate(dtToday)
+        txtApplicationDate.Text = ScreenformatDate(DateTime.Today)
     End Sub
 
     Protected Sub linkDateOfRcptToday_Click(sender As Object, e As EventArgs) Handles linkDateOfRcptToday.Click
-        Dim dtToday As DateTime = DateTime.Today
-
-        txtDateOfReceipt.Text = ScreenformatDate(dtToday)
+        txtDateOfReceipt.Text = ScreenformatDate(DateTime.Today)
     End Sub
 
     Protected Sub linkLastCorrespondenceDateToday_Click(sender As Object, e As EventArgs) Handles linkLastCorrespondenceDateToday.Click
-        Dim dtToday As DateTime = DateTime.Today
-
-        txtLastCorrespondenceDate.Text = ScreenformatDate(dtToday)
+        txtLastCorrespondenceDate.Text = ScreenformatDate(DateTime.Today)
     End Sub
 
 
@@ -998,9 +987,9 @@ Public Class NonGeo_FormA_FillForm
         Dim clsSQLConnection As New SqlConnection()
         clsSQLConnection.ConnectionString = strConnectionString
         Dim clsDataAdapter As New SqlDataAdapter()
-        Dim strSQLCommand As New SqlCommand("Select * from xca_NonGeo_FormA Where EntityID = @EntityID AND TypeOfRequest='Initial'", clsSQLConnection)
-        strSQLCommand.Parameters.AddWithValue("@EntityID", lblEntityID.Text)
-        clsDataAdapter.SelectCommand = strSQLCommand
+        Dim clsSQLCommand As New SqlCommand("Select * from xca_NonGeo_FormA Where EntityID = @EntityID AND TypeOfRequest='Initial'", clsSQLConnection)
+        clsSQLCommand.Parameters.AddWithValue("@EntityID", lblEntityID.Text)
+        clsDataAdapter.SelectCommand = clsSQLCommand
 
         Try
             'Get the Initial requests of this entity into dtInitialRequests.
