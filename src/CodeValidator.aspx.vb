@@ -289,7 +289,7 @@ Partial Public Class CodeValidator
 
                     'If Neighbour is Local Dir10D Code
                     If CBool(drNeighbour("Directional10D_Ind")) = False AndAlso drNeighbour("RateCenter") IsNot DBNull.Value Then
-                        drNeighbourPrimarySet = Me.GetLocals(CStr(drNeighbour("NPA")), CStr(drNeighbour("RateCenter")), RenvoVan.CodeValidator.EASType.Primary)
+                        drNeighbourPrimarySet = Me.GetLocals(CStr(drNeighbour("NPA")), CStr(drNeighbour("RateCenter")), EASType.Primary)
 
                         'Check Primary Diff
                         If CompareLocals(drRequestedPrimarySet, drNeighbourPrimarySet, EASCompareMode.Primary) Then
@@ -307,7 +307,7 @@ Partial Public Class CodeValidator
                                 'Only process Entry if not in already in First Sub Set
                                 If CStr(drRequestedPrimary("NPAFrom")) <> CStr(drRequestedPrimary("NPATo")) OrElse CStr(drRequestedPrimary("RateCenterFrom")) <> CStr(drRequestedPrimary("RateCenterTo")) Then
                                     'Secondary (Primary of Requested)
-                                    Dim drRequestedSecondaryPrimarySet() As DataRow = Me.GetLocals(CStr(drRequestedPrimary("NPATo")), CStr(drRequestedPrimary("RateCenterTo")), RenvoVan.CodeValidator.EASType.Secondary)
+                                    Dim drRequestedSecondaryPrimarySet() As DataRow = Me.GetLocals(CStr(drRequestedPrimary("NPATo")), CStr(drRequestedPrimary("RateCenterTo")), EASType.Secondary)
                                     If drRequestedSecondaryPrimarySet IsNot Nothing Then
 
                                         'Check Secondary Diff
@@ -325,7 +325,7 @@ Partial Public Class CodeValidator
                                                 'Only process Entry if not in already in First Sub Set
                                                 If CStr(drRequestedPrimary("NPAFrom")) <> CStr(drRequestedPrimary("NPATo")) OrElse CStr(drRequestedPrimary("RateCenterFrom")) <> CStr(drRequestedPrimary("RateCenterTo")) Then
                                                     'Get Secondary Set of Neighbouring Code
-                                                    Dim drNeighbourSecondaryPrimarySet() As DataRow = Me.GetLocals(CStr(drNeighbourPrimary("NPATo")), CStr(drNeighbourPrimary("RateCenterTo")), RenvoVan.CodeValidator.EASType.Secondary)
+                                                    Dim drNeighbourSecondaryPrimarySet() As DataRow = Me.GetLocals(CStr(drNeighbourPrimary("NPATo")), CStr(drNeighbourPrimary("RateCenterTo")), EASType.Secondary)
                                                     If drNeighbourSecondaryPrimarySet IsNot Nothing Then
                                                         'Check Tertiary Diff
                                                         If CompareLocals(drRequestedSecondaryPrimarySet, drNeighbourSecondaryPrimarySet, EASCompareMode.Tertiary) Then
@@ -344,7 +344,7 @@ Partial Public Class CodeValidator
                                 'Only process Entry if not in already in First Sub Set
                                 If CStr(drNeighbourPrimary("NPAFrom")) <> CStr(drNeighbourPrimary("NPATo")) OrElse CStr(drNeighbourPrimary("RateCenterFrom")) <> CStr(drNeighbourPrimary("RateCenterTo")) Then
                                     'Get Secondary Set of Neighbouring Code
-                                    Dim drNeighbourPrimarySecondarySet() As DataRow = Me.GetLocals(CStr(drNeighbourPrimary("NPATo")), CStr(drNeighbourPrimary("RateCenterTo")), RenvoVan.CodeValidator.EASType.Secondary)
+                                    Dim drNeighbourPrimarySecondarySet() As DataRow = Me.GetLocals(CStr(drNeighbourPrimary("NPATo")), CStr(drNeighbourPrimary("RateCenterTo")), EASType.Secondary)
                                     If drNeighbourPrimarySecondarySet IsNot Nothing Then
                                         'Check Secondary Diff
                                         If CompareLocals(drRequestedPrimarySet, drNeighbourPrimarySecondarySet, EASCompareMode.SecondaryRight) Then
@@ -1079,8 +1079,7 @@ Format(Now, "MMMM dd, yyyy - HH:mm") & "<br><br>NPA:&nbsp;&nbsp;" & strRequested
     ''' text. Example: St. John's becomes St. John''s. A Nothing argument throws.
     ''' </summary>
     Function HandleApostrophe(ByVal strIn As String) As String
-        Dim strOut As String = strIn.Replace("'", "''")
-        Return strOut
+        Return strIn.Replace("'", "''")
     End Function
 
     Function ExistsNPARCNotices(ByVal strNPA As String, ByVal strRateCenter As String) As Boolean

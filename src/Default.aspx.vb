@@ -22,8 +22,7 @@ Public Class _Default
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Request.QueryString("Auth") = "drasalix" Then
-            Dim tok As String = Session.SessionID
-            Session("AuthToken") = tok
+            Session("AuthToken") = Session.SessionID
             Session("UserID") = Request.QueryString("UserID")
             ' ~/ keeps the page inside this application, whatever the Page value names.
             Response.Redirect("~/" & Request.QueryString("Page") & ".aspx")

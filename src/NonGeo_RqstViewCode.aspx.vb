@@ -15,14 +15,12 @@ Public Class NonGeo_RqstViewCode
             Response.Redirect("/RenvoVan/Default.aspx")     ' Navigate back to the login page  '<===================== SECURE  ================================
         End If
 
-        Dim intTest As Int16
-
         '   Check to ensure UserID is an Int16  
         strUserID = Session("UserID")
         ' Int16.Parse throws on a missing or non-numeric UserID, or one outside -32768 to 32767,
         ' so any of these also returns to login.
         Try
-            intTest = Int16.Parse(strUserID)
+            Int16.Parse(strUserID)
         Catch ex As Exception
             Response.Redirect("/RenvoVan/Default.aspx")
         End Try

@@ -30,7 +30,7 @@ Partial Class NonGeo_ViewCode
             ' The parsed value is discarded. The parse only acts as a gate: a missing, non-numeric
             ' or out-of-range UserID (outside -32768 to 32767) throws and lands in the redirect
             ' below.
-            Dim intTemp As Short = Short.Parse(strUserID)
+            Short.Parse(strUserID)
 
         Catch ex As Exception
             'If the code gets here, the user is logged in but not a drasalix user.  
@@ -425,7 +425,7 @@ Partial Class NonGeo_ViewCode
         'Create sql command
         Dim sqlComm As SqlCommand
         'Create a data table to hold the results of the query
-        Dim datatable1 As DataTable = New DataTable
+        Dim datatableTix As DataTable = New DataTable
 
         sqlConn = New SqlClient.SqlConnection
 
@@ -443,10 +443,10 @@ Partial Class NonGeo_ViewCode
 
         Try
             ' Open the connection and fill the DataAdapter.
-            dataAdap.Fill(datatable1)
+            dataAdap.Fill(datatableTix)
 
-            If datatable1.Rows.Count = 1 Then
-                Return CInt(datatable1(0).Item("Tix"))
+            If datatableTix.Rows.Count = 1 Then
+                Return CInt(datatableTix(0).Item("Tix"))
             End If
 
         Catch ex As Exception
